@@ -95,7 +95,7 @@ Public Class frmDevotionHour
             ' ".dev", including one inside the name.
             sDevotionName = sDevotionDocs(i).Replace(Application.StartupPath, "")
             sDevotionName = sDevotionName.Replace(".dev", "")
-            sDevotionName = sDevotionName.Replace("\", "")
+            sDevotionName = sDevotionName.Replace(Path.DirectorySeparatorChar, "")
             ' The href is the full file path, so BeforeNavigate2 sees a URL ending in ".dev".
             sods.WriteLine("<tr><td><a href='" & sDevotionDocs(i) & "'>" & sDevotionName & "</a></td></tr>")
         Next
@@ -114,7 +114,7 @@ Public Class frmDevotionHour
         For i = 0 To sDevotionDocs.Length - 1
             sDevotionName = sDevotionDocs(i).Replace(Application.StartupPath, "")
             sDevotionName = sDevotionName.Replace(".odev", "")
-            sDevotionName = sDevotionName.Replace("\", "")
+            sDevotionName = sDevotionName.Replace(Path.DirectorySeparatorChar, "")
             sods.WriteLine("<tr><td><a href='" & sDevotionDocs(i) & "'>" & sDevotionName & "</a></td></tr>")
         Next
 
@@ -197,7 +197,7 @@ Public Class frmDevotionHour
             For i = 0 To sDevotionDocs.Length - 1
                 sDevotionName = sDevotionDocs(i).Replace(Application.StartupPath, "")
                 sDevotionName = sDevotionName.Replace(".dev", "")
-                sDevotionName = sDevotionName.Replace("\", "")
+                sDevotionName = sDevotionName.Replace(Path.DirectorySeparatorChar, "")
                 tnDevotion = New TreeNode()
                 tnDevotion.Text = sDevotionName
                 tnDevotion.ImageIndex = 2
@@ -486,7 +486,7 @@ Public Class frmDevotionHour
             e.cancel = True
 
             strGoingTo = strGoingTo.Replace("%", " ")
-            strGoingTo = strGoingTo.Replace(Application.StartupPath & "\", "")
+            strGoingTo = strGoingTo.Replace(Application.StartupPath & Path.DirectorySeparatorChar, "")
             strGoingTo = strGoingTo.Replace(".dev", "")
             ShowOnlineDevotion(strGoingTo)
         ElseIf strGoingTo.EndsWith(".odev") = True Then
@@ -495,7 +495,7 @@ Public Class frmDevotionHour
             strGoingTo = strGoingTo.Replace("%", " ")
 
             Dim strTry As String
-            strTry = strGoingTo.Replace(Application.StartupPath & "\", "")
+            strTry = strGoingTo.Replace(Application.StartupPath & Path.DirectorySeparatorChar, "")
             strTry = strTry.Replace(".odev", "")
             Me.ShowOfflineDevotion(strTry)
         End If

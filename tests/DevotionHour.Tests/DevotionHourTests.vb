@@ -31,6 +31,10 @@ Public Class DevotionHourTests
         Return File.ReadAllText(Path.Combine(Application.StartupPath, "Home.html"))
     End Function
 
+    Private Function HomePageLink(ByVal sFile As String) As String
+        Return Text.RegularExpressions.Regex.Match(HomePage(), "href='([^']*" & Text.RegularExpressions.Regex.Escape(sFile) & ")'").Groups(1).Value
+    End Function
+
     ''' <summary>Writes a devotion's file and refreshes the tree, as the Add dialog's callers do.</summary>
     Private Function AddDevotion(ByVal sName As String) As TreeNode
         File.WriteAllText(DevotionFile(sName), "http://example.org/bread")
@@ -101,6 +105,14 @@ Public Class DevotionHourTests
         Assert.Equal("http://example.org/bread", frmMain.DevotionViewer.LocationURL)
         Assert.Equal("Devotion Hour - Daily Bread", frmMain.Text)
         Assert.Equal("Daily Bread", frmMain.Label2.Text)
+    End Sub
+
+    <Fact>
+    Public Sub HomePageLink_OpensAnOnlineDevotion()
+        AddDevotion("Daily Bread")
+        frmMain.DevotionViewer.Navigate(HomePageLink("Daily Bread.dev"))
+        Assert.Equal("http://example.org/bread", frmMain.DevotionViewer.LocationURL)
+        Assert.Equal("Devotion Hour - Daily Bread", frmMain.Text)
     End Sub
 
     <Fact>
