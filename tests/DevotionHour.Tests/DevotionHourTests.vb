@@ -87,6 +87,7 @@ Public Class DevotionHourTests
         frmMain.MenuItem7.PerformClick()
         Assert.Contains(CStr(Now.Date), HomePage())
         Assert.Contains("1 internet devotion is in your library.", HomePage())
+        Assert.Contains("1 offline devotion is in your library.", HomePage())
         Assert.Contains("<a href='" & DevotionFile("Daily Bread") & "'>Daily Bread</a>", HomePage())
         Assert.Equal(Application.StartupPath & "\Home.html", frmMain.DevotionViewer.LocationURL)
     End Sub
@@ -113,6 +114,14 @@ Public Class DevotionHourTests
         frmMain.DevotionViewer.Navigate(HomePageLink("Daily Bread.dev"))
         Assert.Equal("http://example.org/bread", frmMain.DevotionViewer.LocationURL)
         Assert.Equal("Devotion Hour - Daily Bread", frmMain.Text)
+    End Sub
+
+    <Fact>
+    Public Sub HomePageLink_OpensMorningAndEveningAtAnAnchorOfTheShippedPage()
+        frmMain.DevotionViewer.Navigate(HomePageLink("Morning & Evening.odev"))
+        Dim sAnchor As String = Now.ToString("MM\/dd\/tt", Globalization.CultureInfo.InvariantCulture)
+        Assert.Equal(Application.StartupPath & "\morn_eve.htm#" & sAnchor, frmMain.DevotionViewer.LocationURL)
+        Assert.Contains("<h3 id=" & sAnchor & ">", File.ReadAllText(Path.Combine(Application.StartupPath, "morn_eve.htm")))
     End Sub
 
     <Fact>
