@@ -78,6 +78,8 @@ Public Class DevotionHourTests
         frm.Show()
         Assert.True(frm.Visible)
         Assert.Empty(Application.OpenForms.OfType(Of frmSplash)())
+        Assert.Equal(Application.StartupPath & "\Home.html", frm.DevotionViewer.LocationURL)
+        Assert.Equal(3, frm.TreeView1.Nodes.Count)
     End Sub
 
     <Fact>
