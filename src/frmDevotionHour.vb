@@ -91,10 +91,10 @@ Public Class frmDevotionHour
          "<tr><td bgcolor='#99CCFF'>" & strLibrary & "</td></tr>")
 
         For i = 0 To sDevotionDocs.Length - 1
-            ' For example, "C:\App\Daily Bread.dev" becomes "Daily Bread". Replace removes every
-            ' ".dev", including one inside the name.
+            ' For example, "C:\App\Daily Bread.dev" becomes "Daily Bread". Only the extension is
+            ' removed, so a ".dev" inside the name stays.
             sDevotionName = sDevotionDocs(i).Replace(Application.StartupPath, "")
-            sDevotionName = sDevotionName.Replace(".dev", "")
+            sDevotionName = Path.ChangeExtension(sDevotionName, Nothing)
             sDevotionName = sDevotionName.Replace(Path.DirectorySeparatorChar, "")
             ' The href is the full file path, so BeforeNavigate2 sees a URL ending in ".dev".
             sods.WriteLine("<tr><td><a href='" & sDevotionDocs(i) & "'>" & sDevotionName & "</a></td></tr>")
@@ -113,7 +113,7 @@ Public Class frmDevotionHour
 
         For i = 0 To sDevotionDocs.Length - 1
             sDevotionName = sDevotionDocs(i).Replace(Application.StartupPath, "")
-            sDevotionName = sDevotionName.Replace(".odev", "")
+            sDevotionName = Path.ChangeExtension(sDevotionName, Nothing)
             sDevotionName = sDevotionName.Replace(Path.DirectorySeparatorChar, "")
             sods.WriteLine("<tr><td><a href='" & sDevotionDocs(i) & "'>" & sDevotionName & "</a></td></tr>")
         Next
@@ -196,7 +196,7 @@ Public Class frmDevotionHour
 
             For i = 0 To sDevotionDocs.Length - 1
                 sDevotionName = sDevotionDocs(i).Replace(Application.StartupPath, "")
-                sDevotionName = sDevotionName.Replace(".dev", "")
+                sDevotionName = Path.ChangeExtension(sDevotionName, Nothing)
                 sDevotionName = sDevotionName.Replace(Path.DirectorySeparatorChar, "")
                 tnDevotion = New TreeNode()
                 tnDevotion.Text = sDevotionName
@@ -350,6 +350,7 @@ Public Class frmDevotionHour
 
         Select Case s
             Case "Morning & Evening"
+                CurrentDevotion = s
 
                 'Have to build a String so the browser knows where to go
 
@@ -402,12 +403,13 @@ Public Class frmDevotionHour
         Dim sr As StreamReader
 
         sFileAsString = Path.GetFullPath(Application.StartupPath & "\" & s & ".dev")
-        ' GetFullPath resolves any ".." in the name. The method exits unless the file lies
+        ' GetFullPath resolves any ".." in the name. The method exits unless the file exists
         ' directly in the startup folder.
         If Not String.Equals(Path.GetDirectoryName(sFileAsString), Path.GetFullPath(Application.StartupPath), StringComparison.OrdinalIgnoreCase) Then Exit Sub
+        If Not File.Exists(sFileAsString) Then Exit Sub
 
-        ' This is set only after the path check. The remove handlers use it to name the file they
-        ' delete.
+        ' This is set only after the path check. The Remove button uses it to name the file it
+        ' deletes.
         CurrentDevotion = s
 
         sr = New StreamReader(sFileAsString)
@@ -485,18 +487,18 @@ Public Class frmDevotionHour
         If strGoingTo.EndsWith(".dev") = True Then
             e.cancel = True
 
-            strGoingTo = strGoingTo.Replace("%", " ")
+            strGoingTo = Uri.UnescapeDataString(strGoingTo)
             strGoingTo = strGoingTo.Replace(Application.StartupPath & Path.DirectorySeparatorChar, "")
-            strGoingTo = strGoingTo.Replace(".dev", "")
+            strGoingTo = Path.ChangeExtension(strGoingTo, Nothing)
             ShowOnlineDevotion(strGoingTo)
         ElseIf strGoingTo.EndsWith(".odev") = True Then
             e.cancel = True
 
-            strGoingTo = strGoingTo.Replace("%", " ")
+            strGoingTo = Uri.UnescapeDataString(strGoingTo)
 
             Dim strTry As String
             strTry = strGoingTo.Replace(Application.StartupPath & Path.DirectorySeparatorChar, "")
-            strTry = strTry.Replace(".odev", "")
+            strTry = Path.ChangeExtension(strTry, Nothing)
             Me.ShowOfflineDevotion(strTry)
         End If
     End Sub
@@ -547,20 +549,18 @@ Public Class frmDevotionHour
 
     Private Sub MenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem11.Click
         On Error Resume Next
-        ' These checks test the selected node's text, but the prompt and the deleted file use
-        ' CurrentDevotion.
         If TreeView1.SelectedNode.Text = "" Then Exit Sub
         If TreeView1.SelectedNode.Text = "Devotions" Then Exit Sub
         If TreeView1.SelectedNode.Text = "<Add Devotion>" Then Exit Sub
         If TreeView1.SelectedNode.Text = "Online Devotions" Then Exit Sub
         If TreeView1.SelectedNode.Text = "Offline Devotions" Then Exit Sub
         Dim nResult As MsgBoxResult
-        nResult = MsgBox("Remove " & vbNewLine & CurrentDevotion & "?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Nothing)
+        nResult = MsgBox("Remove " & vbNewLine & TreeView1.SelectedNode.Text & "?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Nothing)
         If nResult = MsgBoxResult.Yes Then
             If TreeView1.SelectedNode.Parent.Text = "Online Devotions" Then
-                File.Delete(Application.StartupPath & "\" & CurrentDevotion & ".dev")
+                File.Delete(Application.StartupPath & "\" & TreeView1.SelectedNode.Text & ".dev")
             Else
-                File.Delete(Application.StartupPath & "\" & CurrentDevotion & ".odev")
+                File.Delete(Application.StartupPath & "\" & TreeView1.SelectedNode.Text & ".odev")
             End If
             TreeView1.SelectedNode.Remove()
         End If

@@ -21,6 +21,7 @@ Public Class DevotionHourTests
         For Each sFile As String In Directory.GetFiles(Application.StartupPath, "*.dev")
             File.Delete(sFile)
         Next
+        File.WriteAllText(Path.Combine(Application.StartupPath, "Morning & Evening.odev"), "")
     End Sub
 
     Private Shared Function DevotionFile(ByVal sName As String) As String
@@ -116,6 +117,10 @@ Public Class DevotionHourTests
         frmMain.DevotionViewer.Navigate(HomePageLink("Daily Bread.dev"))
         Assert.Equal("http://example.org/bread", frmMain.DevotionViewer.LocationURL)
         Assert.Equal("Devotion Hour - Daily Bread", frmMain.Text)
+        ' A browser hands the link on with its spaces escaped.
+        frmMain.MenuItem7.PerformClick()
+        frmMain.DevotionViewer.Navigate(HomePageLink("Daily Bread.dev").Replace(" ", "%20"))
+        Assert.Equal("http://example.org/bread", frmMain.DevotionViewer.LocationURL)
     End Sub
 
     <Fact>
@@ -124,6 +129,9 @@ Public Class DevotionHourTests
         Dim sAnchor As String = Now.ToString("MM\/dd\/tt", Globalization.CultureInfo.InvariantCulture)
         Assert.Equal(Application.StartupPath & "\morn_eve.htm#" & sAnchor, frmMain.DevotionViewer.LocationURL)
         Assert.Contains("<h3 id=" & sAnchor & ">", File.ReadAllText(Path.Combine(Application.StartupPath, "morn_eve.htm")))
+        frmMain.MenuItem7.PerformClick()
+        frmMain.DevotionViewer.Navigate(HomePageLink("Morning & Evening.odev").Replace(" ", "%20"))
+        Assert.Equal(Application.StartupPath & "\morn_eve.htm#" & sAnchor, frmMain.DevotionViewer.LocationURL)
     End Sub
 
     <Fact>
@@ -181,6 +189,7 @@ Public Class DevotionHourTests
 
     <Fact>
     Public Sub Remove_AsksThenDeletesTheFileAndTheNode()
+        AddDevotion("Our Daily Bread")
         Open(AddDevotion("Daily Bread"))
         WhenShown(Of Form)(Sub(frm) frm.DialogResult = DialogResult.No)
         frmMain.Button2.PerformClick()
@@ -189,6 +198,20 @@ Public Class DevotionHourTests
         frmMain.Button2.PerformClick()
         Assert.False(File.Exists(DevotionFile("Daily Bread")))
         Assert.Null(FindNode("Daily Bread"))
+        ' Context menu Delete takes the node selected since the last one opened, as by the arrow keys.
+        Open(AddDevotion("Daily Bread"))
+        frmMain.TreeView1.SelectedNode = FindNode("Our Daily Bread")
+        WhenShown(Of Form)(Sub(frm) frm.DialogResult = DialogResult.Yes)
+        frmMain.MenuItem11.PerformClick()
+        Assert.True(File.Exists(DevotionFile("Daily Bread")))
+        Assert.False(File.Exists(DevotionFile("Our Daily Bread")))
+        ' The Remove button takes Morning & Evening once it is opened after an online devotion.
+        Open(FindNode("Morning & Evening"))
+        WhenShown(Of Form)(Sub(frm) frm.DialogResult = DialogResult.Yes)
+        frmMain.Button2.PerformClick()
+        Assert.True(File.Exists(DevotionFile("Daily Bread")))
+        Assert.False(File.Exists(Path.Combine(Application.StartupPath, "Morning & Evening.odev")))
+        Assert.Null(FindNode("Morning & Evening"))
     End Sub
 
     <Fact>
