@@ -35,11 +35,11 @@ Public Class frmDevotionHour
     Private Sub frmDevotionHour_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error Resume Next
 
-        Dim scr1 As New frmSplash()
+        Dim frmSplashScreen As New frmSplash()
         ' Windows opened with FirstTime = False skip the splash. The field is set before Show, and
         ' Load only runs at Show.
         If FirstTime = True Then
-            scr1.Show()
+            frmSplashScreen.Show()
             Application.DoEvents()
         End If
 
@@ -51,8 +51,8 @@ Public Class frmDevotionHour
 
         '...Unload splash screen
         If FirstTime = True Then
-            scr1.Dispose()
-            scr1 = Nothing
+            frmSplashScreen.Dispose()
+            frmSplashScreen = Nothing
         End If
 
     End Sub
@@ -69,7 +69,7 @@ Public Class frmDevotionHour
         Dim i As Integer
         Dim sDevotionName As String
         ' The writer overwrites any existing Home.html.
-        Dim sods As New StreamWriter(Application.StartupPath + "\Home.html")
+        Dim swHome As New StreamWriter(Application.StartupPath + "\Home.html")
         ' Assigning a Date to a String uses the current culture's short date. The time is
         ' midnight, so no time is shown.
         Dim sToday As String = Now.Date
@@ -82,7 +82,7 @@ Public Class frmDevotionHour
         Else
             strLibrary = "<a name='online'></a>" & sDevotionDocs.Length & " internet devotions are in your library.<a href='#offline'>Go to offline devotions</a>"
         End If
-        sods.Write("<table width='100%' border='0' cellspacing='0' cellpadding='0'>" & _
+        swHome.Write("<table width='100%' border='0' cellspacing='0' cellpadding='0'>" & _
          "<tr><td width='10%'><img src='Header_Tiny.gif' width='225' height='42'></td>" & _
          "<td width='90%'><font size='+2'>" & sToday & "</font></td></tr></table>" & _
          "<p>Please click on a devotion below to go to it, or select one from the list to the left." & _
@@ -97,10 +97,10 @@ Public Class frmDevotionHour
             sDevotionName = Path.ChangeExtension(sDevotionName, Nothing)
             sDevotionName = sDevotionName.Replace(Path.DirectorySeparatorChar, "")
             ' The href is the full file path, so BeforeNavigate2 sees a URL ending in ".dev".
-            sods.WriteLine("<tr><td><a href='" & sDevotionDocs(i) & "'>" & sDevotionName & "</a></td></tr>")
+            swHome.WriteLine("<tr><td><a href='" & sDevotionDocs(i) & "'>" & sDevotionName & "</a></td></tr>")
         Next
 
-        sods.Write("</table>")
+        swHome.Write("</table>")
 
         sDevotionDocs = Directory.GetFiles(Application.StartupPath, "*.odev")
         If sDevotionDocs.Length = 1 Then
@@ -108,22 +108,22 @@ Public Class frmDevotionHour
         Else
             strLibrary = "<a name='offline'></a>" & sDevotionDocs.Length & " offline devotions are in your library.<a href='#online'>Go to online devotions</a>"
         End If
-        sods.Write("<table width='100%' border='0' cellspacing='1' cellpadding='2'>" & _
+        swHome.Write("<table width='100%' border='0' cellspacing='1' cellpadding='2'>" & _
                 "<tr><td bgcolor='#99CCFF'>" & strLibrary & "</td></tr>")
 
         For i = 0 To sDevotionDocs.Length - 1
             sDevotionName = sDevotionDocs(i).Replace(Application.StartupPath, "")
             sDevotionName = Path.ChangeExtension(sDevotionName, Nothing)
             sDevotionName = sDevotionName.Replace(Path.DirectorySeparatorChar, "")
-            sods.WriteLine("<tr><td><a href='" & sDevotionDocs(i) & "'>" & sDevotionName & "</a></td></tr>")
+            swHome.WriteLine("<tr><td><a href='" & sDevotionDocs(i) & "'>" & sDevotionName & "</a></td></tr>")
         Next
 
-        sods.Write("</table>")
+        swHome.Write("</table>")
 
 
-        sods.Close()
+        swHome.Close()
         sDevotionDocs = Nothing
-        sods = Nothing
+        swHome = Nothing
         i = Nothing
         sDevotionName = Nothing
         sToday = Nothing
@@ -346,7 +346,7 @@ Public Class frmDevotionHour
     ''' </summary>
     Public Sub ShowOfflineDevotion(ByVal s As String)
         On Error Resume Next
-        Dim strTestURL As String
+        Dim strFragment As String
 
         Select Case s
             Case "Morning & Evening"
@@ -358,27 +358,27 @@ Public Class frmDevotionHour
                 If Today.Month < 10 Then
                     ' This builds the fragment "MM/DD/AM|PM". For example, 3 March at 14:00 gives
                     ' "03/03/PM".
-                    strTestURL = "0" & Today.Month
+                    strFragment = "0" & Today.Month
                 Else
-                    strTestURL = Today.Month
+                    strFragment = Today.Month
                 End If
-                strTestURL = strTestURL & "/"
+                strFragment = strFragment & "/"
 
                 'Day
                 If Today.Day < 10 Then
-                    strTestURL = strTestURL & "0" & Today.Day
+                    strFragment = strFragment & "0" & Today.Day
                 Else
-                    strTestURL = strTestURL & Today.Day
+                    strFragment = strFragment & Today.Day
                 End If
 
                 ' Hours 0 to 11 are AM, and 12 to 23 are PM.
                 If Now().Hour < 12 Then
-                    strTestURL = strTestURL & "/AM"
+                    strFragment = strFragment & "/AM"
                 Else
-                    strTestURL = strTestURL & "/PM"
+                    strFragment = strFragment & "/PM"
                 End If
 
-                DevotionViewer.Navigate(Application.StartupPath & "\morn_eve.htm#" & strTestURL)
+                DevotionViewer.Navigate(Application.StartupPath & "\morn_eve.htm#" & strFragment)
 
                 'Display Devotion
                 Me.Text = "Devotion Hour - " & s
