@@ -495,11 +495,9 @@ Public Class frmDevotionHour
             e.cancel = True
 
             strGoingTo = Uri.UnescapeDataString(strGoingTo)
-
-            Dim strTry As String
-            strTry = strGoingTo.Replace(Application.StartupPath & Path.DirectorySeparatorChar, "")
-            strTry = Path.ChangeExtension(strTry, Nothing)
-            Me.ShowOfflineDevotion(strTry)
+            strGoingTo = strGoingTo.Replace(Application.StartupPath & Path.DirectorySeparatorChar, "")
+            strGoingTo = Path.ChangeExtension(strGoingTo, Nothing)
+            ShowOfflineDevotion(strGoingTo)
         End If
     End Sub
 
