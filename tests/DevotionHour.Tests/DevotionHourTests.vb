@@ -1,8 +1,8 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' One test a job of ../shared/JOBS.md, each through a main window shown as Sub Main shows it, then
-''' the rules that those jobs rest on. Application.StartupPath is this project's output folder.
+''' One test for each thing a user does, each through a main window shown as Sub Main shows it, then
+''' the rules that those rest on. Application.StartupPath is this project's output folder.
 ''' </summary>
 Public Class DevotionHourTests
     Implements IDisposable
